@@ -243,13 +243,13 @@ Partial Public Class Form1
 		End If
 		' NameWindow borrows TextBox11 as a scratch buffer, so TextBox11 must be refilled here
 		' after any renaming.
-		TextBox11.Text = Mid(d1, 1, 8)
-		' Each name in the list is taken as exactly 8 characters followed by a comma, so the slots
-		' start 9 apart: 1, 10, 19, 28, 37. A shorter or longer name shifts every later slot.
-		TextBox12.Text = Mid(d1, 10, 8)
-		TextBox13.Text = Mid(d1, 19, 8)
-		TextBox14.Text = Mid(d1, 28, 8)
-		TextBox15.Text = Mid(d1, 37, 8)
+		' The names in the list are separated by commas; missing ones leave their slot empty.
+		Dim Names() As String = Split(d1 & ",,,,", ",")
+		TextBox11.Text = Names(0)
+		TextBox12.Text = Names(1)
+		TextBox13.Text = Names(2)
+		TextBox14.Text = Names(3)
+		TextBox15.Text = Names(4)
 
 		' Sets the Radio button of the first Avie Found.
 		Call RadioButton6.PerformClick()
@@ -306,9 +306,9 @@ Partial Public Class Form1
 		If Myhwnd > 0 Then
 			CallbackStr = SendMessageByNum(Myhwnd, WM_GETTEXTLENGTH, 0, 0)
 			' One extra character is allowed for the terminator that WM_GETTEXT writes.
-			SearchName = Space(CallbackStr + 1)
-			CallbackStr = SendMessageByString(Myhwnd, WM_GETTEXT, CallbackStr + 1, SearchName)
-			TextBox11.Text = SearchName
+			Dim Buffer As New System.Text.StringBuilder(CInt(CallbackStr) + 1)
+			CallbackStr = SendMessageByString(Myhwnd, WM_GETTEXT, CallbackStr + 1, Buffer)
+			TextBox11.Text = Buffer.ToString
 
 			' A title that was already renamed has the old " |-| ..." suffix cut off first, so
 			' renaming again replaces the label instead of stacking it.

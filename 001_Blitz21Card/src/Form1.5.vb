@@ -6,8 +6,6 @@ Imports System.Threading
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Const WM_GETTEXT As Integer = 13
-
     Private Sub Button_GetDeal_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_GetDeal.Click
         Dim ChatBuffer As Object
         Dim Round As Integer
