@@ -396,9 +396,9 @@ Partial Public Class Form1
         backup = backup & "Cards Left = " & Label_CardsLeft.Text & vbNewLine
         backup = backup & "Round = " & Label_Round.Text & vbNewLine
         If Me.Text = AntiCardName & VersionNumber Then
-            backup = backup & "GameMode = AntiBlitz"
+            backup = backup & "GameMode = AntiBlitz" & vbNewLine
         Else
-            backup = backup & "GameMode = Normal"
+            backup = backup & "GameMode = Normal" & vbNewLine
         End If
         For z = 1 To 16
             backup = backup & "GridCards" & z.ToString & " = " & GridCards.GetValue(z).ToString & vbNewLine

@@ -5,19 +5,19 @@ Partial Public Class Form1
     ''' These entry points are bound when each one is first called, not when the form loads. A
     ''' missing DLL surfaces only at that first call.
     ''' </summary>
-    Private Declare Function DapiStart Lib "vzdapiold.dll" (ByVal AppName As String) As Boolean
+    Private Declare Function DapiStart Lib "vzdapiold.dll" (<MarshalAs(UnmanagedType.LPStr)> ByVal AppName As String) As Boolean
 
     Private Declare Function DapiStop Lib "vzdapiold.dll" () As Integer
 
     Private Declare Function DapiIsVZThere Lib "vzdapiold.dll" () As Boolean
 
-    Private Declare Function DapiGetText Lib "vzdapiold.dll" (ByVal Buffer As String, ByVal length As Integer, ByVal Timeout As Integer) As String
+    Private Declare Function DapiGetText Lib "vzdapiold.dll" (<MarshalAs(UnmanagedType.LPStr)> ByVal Buffer As String, ByVal length As Integer, ByVal Timeout As Integer) As String
 
-    Private Declare Function DapiSpeak Lib "vzdapiold.dll" (ByVal txt As String, ByVal Timeout As Integer) As Boolean
+    Private Declare Function DapiSpeak Lib "vzdapiold.dll" (<MarshalAs(UnmanagedType.LPStr)> ByVal txt As String, ByVal Timeout As Integer) As Boolean
 
-    Private Declare Function DapiThink Lib "vzdapiold.dll" (ByVal txt As String, ByVal Timeout As Integer) As Boolean
+    Private Declare Function DapiThink Lib "vzdapiold.dll" (<MarshalAs(UnmanagedType.LPStr)> ByVal txt As String, ByVal Timeout As Integer) As Boolean
 
-    Private Declare Function DapiESP Lib "vzdapiold.dll" (ByVal Avatar As String, ByVal txt As String, ByVal Timeout As Integer) As Boolean
+    Private Declare Function DapiESP Lib "vzdapiold.dll" (<MarshalAs(UnmanagedType.LPStr)> ByVal Avatar As String, <MarshalAs(UnmanagedType.LPStr)> ByVal txt As String, ByVal Timeout As Integer) As Boolean
 
     Private Declare Function DapiPressButton Lib "vzdapiold.dll" (ByVal ButtonNumber As Short) As Boolean
 
@@ -25,7 +25,7 @@ Partial Public Class Form1
 
     Private Declare Function DapiSetVZWindow Lib "vzdapiold.dll" (ByVal Window As Integer) As Boolean
 
-    Private Declare Function DapiGetVZWindowList Lib "vzdapiold.dll" (ByVal Buffer As String, ByVal length As Integer, ByVal Timeout As Integer) As String
+    Private Declare Function DapiGetVZWindowList Lib "vzdapiold.dll" (<MarshalAs(UnmanagedType.LPStr)> ByVal Buffer As String, ByVal length As Integer, ByVal Timeout As Integer) As String
 
     ''' <summary>
     ''' Standard Win32 message numbers: WM_GETTEXT is 13 and WM_GETTEXTLENGTH is 14. Ask for the
@@ -42,8 +42,8 @@ Partial Public Class Form1
     ''' A Declare with no Ansi, Unicode or Auto modifier marshals strings as ANSI, which matches the
     ''' "A" entry points named in these aliases.
     ''' </summary>
-    Declare Function FindWindow Lib "user32" Alias "FindWindowA" (ByVal lpClassName As String, ByVal lpWindowName As String) As Integer
-    Declare Function SetWindowText Lib "user32" Alias "SetWindowTextA" (ByVal hwnd As Integer, ByVal lpString As String) As Integer
+    Declare Function FindWindow Lib "user32" Alias "FindWindowA" (<MarshalAs(UnmanagedType.LPStr)> ByVal lpClassName As String, <MarshalAs(UnmanagedType.LPStr)> ByVal lpWindowName As String) As Integer
+    Declare Function SetWindowText Lib "user32" Alias "SetWindowTextA" (ByVal hwnd As Integer, <MarshalAs(UnmanagedType.LPStr)> ByVal lpString As String) As Integer
     ''' <summary>
     ''' Alias of SendMessageA with a numeric lParam, for messages such as WM_GETTEXTLENGTH that take
     ''' no buffer.
