@@ -19,6 +19,8 @@
 #define MAXLINE 1024
 
 static int chosen_window = 0;
+/* Between DapiStart and DapiStop the card is connected: only then do its words reach the chat. */
+static int started = 0;
 
 static char *read_file(const char *path, long *size)
 {
@@ -70,9 +72,17 @@ static void append_chat(const char *who, const char *text)
     fclose(f);
 }
 
-int DapiStart(const char *app_name) { return 1; }
+int DapiStart(const char *app_name)
+{
+    started = 1;
+    return 1;
+}
 
-int DapiStop(void) { return 0; }
+int DapiStop(void)
+{
+    started = 0;
+    return 0;
+}
 
 int DapiIsVZThere(void) { return access(CHAT, F_OK) == 0; }
 
@@ -93,6 +103,8 @@ int DapiSpeak(const char *text, int timeout)
     static char names[MAXWIN][MAXLINE], titles[MAXWIN][MAXLINE];
     int n = read_windows(names, titles);
     int i = chosen_window == 0 || chosen_window > n ? n - 1 : chosen_window - 1;
+    if (!started)
+        return 0;
     append_chat(n > 0 ? names[i] : "Me", text);
     return 1;
 }
@@ -100,6 +112,8 @@ int DapiSpeak(const char *text, int timeout)
 int DapiESP(const char *avatar, const char *text, int timeout)
 {
     char who[MAXLINE];
+    if (!started)
+        return 0;
     snprintf(who, sizeof who, "ESP to %s", avatar);
     append_chat(who, text);
     return 1;

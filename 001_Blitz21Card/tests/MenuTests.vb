@@ -1,4 +1,7 @@
 Public Class MenuTests
+    ' The stand-in's own entry, to see whether the card left it connected.
+    Private Declare Function DapiSpeak Lib "vzdapiold.dll" (<MarshalAs(UnmanagedType.LPStr)> ByVal txt As String, ByVal Timeout As Integer) As Boolean
+
     <Fact>
     Sub AlwaysOnTopToggles()
         Using world As New World("chat.txt", "")
@@ -71,12 +74,15 @@ Public Class MenuTests
     End Sub
 
     <Fact>
-    Sub ExitClosesTheCard()
+    Sub ExitClosesTheCardAndStopsDapi()
         Using world As New World("chat.txt", "")
             Dim card = world.Open()
+            Assert.True(DapiSpeak("connected", 0))
             card.MI_Exit.PerformClick()
             Application.DoEvents()
             Assert.True(card.IsDisposed Or Not card.Visible)
+            Assert.False(DapiSpeak("still connected?", 0))
+            Assert.Equal(vbLf & "Me: connected", world.Read("chat.txt"))
         End Using
     End Sub
 End Class
