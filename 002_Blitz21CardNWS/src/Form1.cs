@@ -151,7 +151,7 @@ namespace Blitz21CardNWS
 		/// DllNotFoundException.
 		/// </summary>
 		[DllImport("vzdapi.dll", EntryPoint = "DapiStart", ExactSpelling = true, CharSet = CharSet.Ansi, SetLastError = true)]
-		private static extern bool DapiStart([MarshalAs(UnmanagedType.VBByRefStr)] ref string AppName);
+		private static extern bool DapiStart(string AppName);
 
 		[DllImport("vzdapi.dll", EntryPoint = "DapiStop", ExactSpelling = true, CharSet = CharSet.Ansi, SetLastError = true)]
 		private static extern int DapiStop();
@@ -164,16 +164,16 @@ namespace Blitz21CardNWS
 		/// writes into that buffer in place.
 		/// </summary>
 		[DllImport("vzdapi.dll", EntryPoint = "DapiGetText", ExactSpelling = true, CharSet = CharSet.Ansi, SetLastError = true)]
-		private static extern string DapiGetText([MarshalAs(UnmanagedType.VBByRefStr)] ref string Buffer, int length, int Timeout);
+		private static extern string DapiGetText(string Buffer, int length, int Timeout);
 
 		[DllImport("vzdapi.dll", EntryPoint = "DapiSpeak", ExactSpelling = true, CharSet = CharSet.Ansi, SetLastError = true)]
-		private static extern bool DapiSpeak([MarshalAs(UnmanagedType.VBByRefStr)] ref string txt, int Timeout);
+		private static extern bool DapiSpeak(string txt, int Timeout);
 
 		[DllImport("vzdapi.dll", EntryPoint = "DapiThink", ExactSpelling = true, CharSet = CharSet.Ansi, SetLastError = true)]
-		private static extern bool DapiThink([MarshalAs(UnmanagedType.VBByRefStr)] ref string txt, int Timeout);
+		private static extern bool DapiThink(string txt, int Timeout);
 
 		[DllImport("vzdapi.dll", EntryPoint = "DapiESP", ExactSpelling = true, CharSet = CharSet.Ansi, SetLastError = true)]
-		private static extern bool DapiESP([MarshalAs(UnmanagedType.VBByRefStr)] ref string Avatar, [MarshalAs(UnmanagedType.VBByRefStr)] ref string txt, int Timeout);
+		private static extern bool DapiESP(string Avatar, string txt, int Timeout);
 
 		[DllImport("vzdapi.dll", EntryPoint = "DapiPressButton", ExactSpelling = true, CharSet = CharSet.Ansi, SetLastError = true)]
 		private static extern bool DapiPressButton(short ButtonNumber);
