@@ -108,6 +108,10 @@ Friend Class World
     Sub Dispose() Implements IDisposable.Dispose
         Ticker.Dispose()
         If Card IsNot Nothing Then Card.Dispose()
+        ' Mono's GDI+ is not thread-safe: the card's fonts and pictures are finalized here, while
+        ' no test draws, rather than on the finalizer thread during the next test.
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
         Environment.CurrentDirectory = Path.GetTempPath()
         Directory.Delete(Folder, True)
     End Sub

@@ -119,6 +119,10 @@ namespace Blitz21CardNWS.Tests
 		{
 			ticker.Dispose();
 			Card?.Dispose();
+			// Mono's GDI+ is not thread-safe: the card's fonts and pictures are finalized here,
+			// while no test draws, rather than on the finalizer thread during the next test.
+			GC.Collect();
+			GC.WaitForPendingFinalizers();
 			Environment.CurrentDirectory = Path.GetTempPath();
 			Directory.Delete(Folder, true);
 		}
