@@ -19,6 +19,8 @@
 #define MAXLINE 1024
 
 static int chosen_window = 0;
+/* windows.txt as read_windows last found it. */
+static char names[MAXWIN][MAXLINE], titles[MAXWIN][MAXLINE];
 /* Between DapiStart and DapiStop the card is connected: only then do its words reach the chat. */
 static int started = 0;
 
@@ -40,7 +42,7 @@ static char *read_file(const char *path, long *size)
 }
 
 /* Reads windows.txt into names and titles; returns the number of lines. */
-static int read_windows(char names[][MAXLINE], char titles[][MAXLINE])
+static int read_windows(void)
 {
     FILE *f = fopen(WINDOWS, "r");
     char line[2 * MAXLINE];
@@ -100,8 +102,7 @@ char *DapiGetText(const char *buffer, int length, int timeout)
 
 int DapiSpeak(const char *text, int timeout)
 {
-    static char names[MAXWIN][MAXLINE], titles[MAXWIN][MAXLINE];
-    int n = read_windows(names, titles);
+    int n = read_windows();
     int i = chosen_window == 0 || chosen_window > n ? n - 1 : chosen_window - 1;
     if (!started)
         return 0;
@@ -140,8 +141,7 @@ int DapiSetVZWindow(int window)
 
 char *DapiGetVZWindowList(const char *buffer, int length, int timeout)
 {
-    static char names[MAXWIN][MAXLINE], titles[MAXWIN][MAXLINE];
-    int n = read_windows(names, titles), i;
+    int n = read_windows(), i;
     char *list = calloc(1, (size_t)n * MAXLINE + 1);
     for (i = 0; i < n; i++) {
         if (i > 0)
@@ -154,8 +154,7 @@ char *DapiGetVZWindowList(const char *buffer, int length, int timeout)
 /* A window's handle is its line number in windows.txt, from 1; 0 when the name is absent. */
 int FindWindowA(const char *class_name, const char *window_name)
 {
-    static char names[MAXWIN][MAXLINE], titles[MAXWIN][MAXLINE];
-    int n = read_windows(names, titles), i;
+    int n = read_windows(), i;
     for (i = 0; class_name && i < n; i++)
         if (strcmp(names[i], class_name) == 0)
             return i + 1;
@@ -167,8 +166,7 @@ int FindWindowA(const char *class_name, const char *window_name)
 
 int SendMessageA(int hwnd, int message, int wparam, char *lparam)
 {
-    static char names[MAXWIN][MAXLINE], titles[MAXWIN][MAXLINE];
-    int n = read_windows(names, titles), length;
+    int n = read_windows(), length;
     if (hwnd < 1 || hwnd > n)
         return 0;
     length = (int)strlen(titles[hwnd - 1]);
@@ -185,8 +183,7 @@ int SendMessageA(int hwnd, int message, int wparam, char *lparam)
 
 int SetWindowTextA(int hwnd, const char *text)
 {
-    static char names[MAXWIN][MAXLINE], titles[MAXWIN][MAXLINE];
-    int n = read_windows(names, titles), i;
+    int n = read_windows(), i;
     FILE *f;
     if (hwnd < 1 || hwnd > n || !(f = fopen(WINDOWS, "w")))
         return 0;

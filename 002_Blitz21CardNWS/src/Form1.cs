@@ -160,8 +160,8 @@ namespace Blitz21CardNWS
 		private static extern bool DapiIsVZThere();
 
 		/// <summary>
-		/// The caller must pre-size Buffer to at least `length` characters, because the native side
-		/// writes into that buffer in place.
+		/// The caller pre-sizes Buffer to `length` characters; the chat's text comes back as the
+		/// return value, since a plain string is not copied back.
 		/// </summary>
 		[DllImport("vzdapi.dll", EntryPoint = "DapiGetText", ExactSpelling = true, CharSet = CharSet.Ansi, SetLastError = true)]
 		private static extern string DapiGetText(string Buffer, int length, int Timeout);
