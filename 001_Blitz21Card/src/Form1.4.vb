@@ -18,7 +18,7 @@ Partial Public Class Form1
 		Next i
 		GB_WindowSelect.BringToFront()
 		' This fills the window list at start-up without renaming any windows.
-		Call Button_dapiRefresh.PerformClick()
+		Call RefreshWindows(False)
 	End Sub
 
 	Private Sub Form1_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Closed
@@ -252,7 +252,8 @@ Partial Public Class Form1
 		TextBox15.Text = Names(4)
 
 		' Sets the Radio button of the first Avie Found.
-		Call RadioButton6.PerformClick()
+		RadioButton6.Checked = True
+		Call RadioButton6_Click(RadioButton6, EventArgs.Empty)
 		If TextBox11.Text = "" Then
 			RadioButton1.Enabled = False
 		Else
