@@ -31,7 +31,7 @@ Partial Public Class Form1
             StartSearch = InStr(DealStart, RTB_Temp.Text, vbLf & "ESP from " & TB_HostName.Text & ": Blitz21Deal")
             If StartSearch > 0 Then DealStart = StartSearch + 1
         Loop
-        If DealStart > 0 Then
+        If DealStart > 1 Then
             DealStart = DealStart + (TB_HostName.TextLength + 13)
             StartSearch = InStr(DealStart, RTB_Temp.Text, vbLf)
             PointsStart = InStr(DealStart, RTB_Temp.Text, "|")

@@ -47,6 +47,12 @@ namespace Blitz21CardNWS
 				StartSearch = Strings.InStr(DealStart, text, "\nESP from " + host + ": Blitz21Deal");
 				if (StartSearch > 0) DealStart = StartSearch + 1;
 			}
+			if (DealStart == 1)
+			{
+				Interaction.MsgBox("No Deals Found");
+				Button_GetDeal.Enabled = true;
+				return;
+			}
 			DealStart = DealStart + (host.Length + 13);
 			StartSearch = Strings.InStr(DealStart, text, "\n");
 			PointsStart = Strings.InStr(DealStart, text, "|");
