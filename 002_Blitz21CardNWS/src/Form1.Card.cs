@@ -4,7 +4,7 @@ using Microsoft.VisualBasic;
 
 namespace Blitz21CardNWS
 {
-	// Start, the chat buttons, Register and the menu: the VB card's Form1.4.vb without its
+	// Start, the chat buttons, Register and the menu: the VB card's Form1.Card.vb without its
 	// Window Select.
 	public partial class Form1
 	{

@@ -9,8 +9,8 @@ using Microsoft.VisualBasic;
 
 namespace Blitz21CardNWS
 {
-	// The deal, the grid and its scoring, and the encrypted backup: the VB card's Form1.5.vb and
-	// Form1.6.vb.
+	// The deal, the grid and its scoring, and the encrypted backup: the VB card's Form1.Game.vb
+	// and Form1.Recover.vb.
 	public partial class Form1
 	{
 		private const string BackupKey = "jhdfojwi18x90";
