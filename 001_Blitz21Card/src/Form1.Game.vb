@@ -125,10 +125,10 @@ Partial Public Class Form1
                     cardsuit = cardsuit - 4
                 Loop
                 cardno = Asc(Mid(Deal, x * 2, 1)) - KeyCode
-                Do While cardno > WM_GETTEXT
-                    cardno = cardno - WM_GETTEXT
+                Do While cardno > 13
+                    cardno = cardno - 13
                 Loop
-                cardno = cardno + ((cardsuit - 1) * WM_GETTEXT)
+                cardno = cardno + ((cardsuit - 1) * 13)
                 Cards.SetValue(cardno, 53 - x)
             Next
             Label_CardsLeft.Text = "52"
@@ -167,8 +167,8 @@ Partial Public Class Form1
                     End If
                     GridCardsBackup.SetValue(cardno, clickedcard)
 
-                    Do While cardno > WM_GETTEXT
-                        cardno = cardno - WM_GETTEXT
+                    Do While cardno > 13
+                        cardno = cardno - 13
                     Loop
                     GridCards.SetValue(cardno, clickedcard)
 
