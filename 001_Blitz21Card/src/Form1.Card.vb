@@ -333,8 +333,8 @@ Partial Public Class Form1
 	End Function
 
 	Private Sub Button_Register_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Register.Click
-		Dim BBstop, VZstop, BBnum, VZnum As Integer
-		Dim D As Object
+		Dim PromptPos, BlitzPos, FoundPos, LineStart As Integer
+		Dim ChatBuffer As Object
 		Dim AntiBlitz As Boolean
 
 		Button_Register.Enabled = False
@@ -344,65 +344,62 @@ Partial Public Class Form1
 			Button_Register.Enabled = True
 			Exit Sub
 		End If
-		D = New String(Chr(0), 32678)
-		BBstop = 1
-		VZstop = 1
-		BBnum = 1
-		VZnum = 1
+		ChatBuffer = New String(Chr(0), 32678)
+		PromptPos = 1
+		BlitzPos = 1
+		FoundPos = 1
+		LineStart = 1
 		AntiBlitz = False
 
 		' Read the entire top section of BB
-		RTB_Temp.Text = (DapiGetText(CStr(D), Len(D), 1500))
-		BBstop = 1
-		VZstop = 2
-		BBnum = 3
+		RTB_Temp.Text = (DapiGetText(ChatBuffer, Len(ChatBuffer), 1500))
 		' Five characters or fewer is treated as a read that timed out.
 		If RTB_Temp.TextLength > 5 Then
 			' found something in the BB
 			TB_HostName.Text = ""
-			BBstop = 0
-			VZstop = 1
-			BBnum = 1
-			' After this loop BBstop holds the start of the last Blitz-21 prompt and VZnum holds
-			' the one before it. BBstop stays 0 if there is none.
-			While VZstop > 0
-				VZstop = InStr(BBstop + 1, RTB_Temp.Text, ":  * Blitz-21: Please Register Your Card Now * ")
-				If VZstop > 0 Then
+			PromptPos = 0
+			BlitzPos = 1
+			FoundPos = 1
+			' After this loop PromptPos holds the start of the last Blitz-21 prompt and LineStart holds
+			' the one before it. PromptPos stays 0 if there is none.
+			While BlitzPos > 0
+				BlitzPos = InStr(PromptPos + 1, RTB_Temp.Text, ":  * Blitz-21: Please Register Your Card Now * ")
+				If BlitzPos > 0 Then
 					'BB Line  : 
-					VZnum = BBstop
-					BBstop = VZstop
+					LineStart = PromptPos
+					PromptPos = BlitzPos
 				End If
 			End While
-			While BBnum > 0
+			While FoundPos > 0
 				' The search starts after the last Blitz-21 prompt, so Anti-Blitz wins only when
 				' its prompt is the more recent one.
-				BBnum = InStr(BBstop + 1, RTB_Temp.Text, ":  * Anti-Blitz: Please Register Your Card Now * ")
-				If BBnum > 0 Then
+				FoundPos = InStr(PromptPos + 1, RTB_Temp.Text, ":  * Anti-Blitz: Please Register Your Card Now * ")
+				If FoundPos > 0 Then
 					'BB Line  : 
 					AntiBlitz = True
-					VZnum = BBstop
-					BBstop = BBnum
+					LineStart = PromptPos
+					PromptPos = FoundPos
 				End If
 			End While
 
 
-			If BBstop > 0 Then
+			If PromptPos > 0 Then
 				' got a BB line
 				' Find the final Enter
-				BBnum = VZnum
+				FoundPos = LineStart
 				' This walks forward to the last line feed before the prompt. The host name is
 				' then the text from there up to the first ": ", so "\nDealer:  * Blitz-21: ..."
 				' yields "Dealer".
-				While BBnum < BBstop
-					BBnum = InStr(VZnum + 1, RTB_Temp.Text, Chr(10))
-					If BBnum = 0 Then Exit While
-					If BBnum < BBstop Then
-						VZnum = BBnum
+				While FoundPos < PromptPos
+					FoundPos = InStr(LineStart + 1, RTB_Temp.Text, Chr(10))
+					If FoundPos = 0 Then Exit While
+					If FoundPos < PromptPos Then
+						LineStart = FoundPos
 					End If
 				End While
 				' look for the first : 
-				BBnum = InStr(VZnum + 1, RTB_Temp.Text, ": ")
-				TB_HostName.Text = Mid(RTB_Temp.Text, VZnum + 1, BBnum - VZnum - 1)
+				FoundPos = InStr(LineStart + 1, RTB_Temp.Text, ": ")
+				TB_HostName.Text = Mid(RTB_Temp.Text, LineStart + 1, FoundPos - LineStart - 1)
 
 			End If
 			If TB_HostName.Text = "" Then

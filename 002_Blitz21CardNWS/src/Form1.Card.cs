@@ -105,7 +105,7 @@ namespace Blitz21CardNWS
 
 		private void Button_Register_Click(object sender, EventArgs e)
 		{
-			int BBstop, VZstop, BBnum, VZnum;
+			int PromptPos, BlitzPos, FoundPos, LineStart;
 			bool AntiBlitz = false;
 			string text;
 
@@ -116,56 +116,56 @@ namespace Blitz21CardNWS
 				Button_Register.Enabled = true;
 				return;
 			}
-			string D = new string('\0', 32678);
-			RTB_Temp.Text = DapiGetText(D, D.Length, 1500);
+			string ChatBuffer = new string('\0', 32678);
+			RTB_Temp.Text = DapiGetText(ChatBuffer, ChatBuffer.Length, 1500);
 			// Five characters or fewer is treated as a read that timed out.
 			if (RTB_Temp.TextLength > 5)
 			{
 				text = RTB_Temp.Text;
 				TB_HostName.Text = "";
-				BBstop = 0;
-				VZstop = 1;
-				BBnum = 1;
-				VZnum = 1;
-				// After this loop BBstop holds the start of the last Blitz-21 prompt and VZnum
-				// holds the one before it. BBstop stays 0 if there is none.
-				while (VZstop > 0)
+				PromptPos = 0;
+				BlitzPos = 1;
+				FoundPos = 1;
+				LineStart = 1;
+				// After this loop PromptPos holds the start of the last Blitz-21 prompt and LineStart
+				// holds the one before it. PromptPos stays 0 if there is none.
+				while (BlitzPos > 0)
 				{
-					VZstop = Strings.InStr(BBstop + 1, text, ":  * Blitz-21: Please Register Your Card Now * ");
-					if (VZstop > 0)
+					BlitzPos = Strings.InStr(PromptPos + 1, text, ":  * Blitz-21: Please Register Your Card Now * ");
+					if (BlitzPos > 0)
 					{
-						VZnum = BBstop;
-						BBstop = VZstop;
+						LineStart = PromptPos;
+						PromptPos = BlitzPos;
 					}
 				}
 				// The search starts after the last Blitz-21 prompt, so Anti-Blitz wins only when
 				// its prompt is the more recent one.
-				while (BBnum > 0)
+				while (FoundPos > 0)
 				{
-					BBnum = Strings.InStr(BBstop + 1, text, ":  * Anti-Blitz: Please Register Your Card Now * ");
-					if (BBnum > 0)
+					FoundPos = Strings.InStr(PromptPos + 1, text, ":  * Anti-Blitz: Please Register Your Card Now * ");
+					if (FoundPos > 0)
 					{
 						AntiBlitz = true;
-						VZnum = BBstop;
-						BBstop = BBnum;
+						LineStart = PromptPos;
+						PromptPos = FoundPos;
 					}
 				}
-				if (BBstop > 0)
+				if (PromptPos > 0)
 				{
 					// The host name runs from the last line feed before the prompt up to the
 					// first ": " after it.
-					BBnum = VZnum;
-					while (BBnum < BBstop)
+					FoundPos = LineStart;
+					while (FoundPos < PromptPos)
 					{
-						BBnum = Strings.InStr(VZnum + 1, text, "\n");
-						if (BBnum == 0) break;
-						if (BBnum < BBstop)
+						FoundPos = Strings.InStr(LineStart + 1, text, "\n");
+						if (FoundPos == 0) break;
+						if (FoundPos < PromptPos)
 						{
-							VZnum = BBnum;
+							LineStart = FoundPos;
 						}
 					}
-					BBnum = Strings.InStr(VZnum + 1, text, ": ");
-					TB_HostName.Text = Strings.Mid(text, VZnum + 1, BBnum - VZnum - 1);
+					FoundPos = Strings.InStr(LineStart + 1, text, ": ");
+					TB_HostName.Text = Strings.Mid(text, LineStart + 1, FoundPos - LineStart - 1);
 				}
 				if (TB_HostName.Text == "")
 				{
