@@ -208,15 +208,12 @@ Partial Public Class Form1
 	End Sub
 
 	Private Function RefreshWindows(ByVal Rename As Boolean)
-		Dim D As Object
 		Dim d1 As Object
-		Dim containskey As String
 		d1 = New String(Chr(0), 32678)
-		containskey = CStr(d1)
 
 		' The buffer is filled with Chr(0) and its length is passed along with it, so the call has
 		' room to write the comma-separated window list, waiting up to 1000 ms.
-		d1 = DapiGetVZWindowList(containskey, Len(d1), 1000)
+		d1 = DapiGetVZWindowList(d1, Len(d1), 1000)
 
 		If Rename And d1.length > 7 Then
 			Dim Spos As Integer
@@ -294,38 +291,37 @@ Partial Public Class Form1
 			TextBox15.Text = "5th Avie Logged in - "
 			TextBox15.AppendText(d1)
 		End If
-		RefreshWindows = D
 	End Function
 
 	Private Function NameWindow(ByVal Name As String, ByVal whichnumber As Integer)
 		Dim Myhwnd As Integer
-		Dim CallbackStr As Long
+		Dim Result As Long
 		Dim SearchName As String
 		SearchName = vbNullString
 
 		Myhwnd = FindWindow(Name, SearchName)
 		If Myhwnd > 0 Then
-			CallbackStr = SendMessageByNum(Myhwnd, WM_GETTEXTLENGTH, 0, 0)
+			Result = SendMessageByNum(Myhwnd, WM_GETTEXTLENGTH, 0, 0)
 			' One extra character is allowed for the terminator that WM_GETTEXT writes.
-			Dim Buffer As New System.Text.StringBuilder(CInt(CallbackStr) + 1)
-			CallbackStr = SendMessageByString(Myhwnd, WM_GETTEXT, CallbackStr + 1, Buffer)
+			Dim Buffer As New System.Text.StringBuilder(CInt(Result) + 1)
+			Result = SendMessageByString(Myhwnd, WM_GETTEXT, Result + 1, Buffer)
 			TextBox11.Text = Buffer.ToString
 
 			' A title that was already renamed has the old " |-| ..." suffix cut off first, so
 			' renaming again replaces the label instead of stacking it.
-			CallbackStr = InStr(TextBox11.Text, " |-| ")
-			If CallbackStr > 0 Then
-				TextBox11.Text = Mid(TextBox11.Text, 1, CallbackStr - 1)
+			Result = InStr(TextBox11.Text, " |-| ")
+			If Result > 0 Then
+				TextBox11.Text = Mid(TextBox11.Text, 1, Result - 1)
 			End If
 			If whichnumber = 1 Then
-				CallbackStr = SetWindowText(Myhwnd, TextBox11.Text & " |-| 1st Logged in - " & Name)
+				Result = SetWindowText(Myhwnd, TextBox11.Text & " |-| 1st Logged in - " & Name)
 			ElseIf whichnumber = 2 Then
-				CallbackStr = SetWindowText(Myhwnd, TextBox11.Text & " |-| 2nd Logged in - " & Name)
+				Result = SetWindowText(Myhwnd, TextBox11.Text & " |-| 2nd Logged in - " & Name)
 			ElseIf whichnumber = 3 Then
-				CallbackStr = SetWindowText(Myhwnd, TextBox11.Text & " |-| 3rd Logged in - " & Name)
+				Result = SetWindowText(Myhwnd, TextBox11.Text & " |-| 3rd Logged in - " & Name)
 			Else
 				' Any number above 3 gets "th", for example 4 gives "4th Logged in - ".
-				CallbackStr = SetWindowText(Myhwnd, TextBox11.Text & " |-| " & whichnumber.ToString & "th Logged in - " & Name)
+				Result = SetWindowText(Myhwnd, TextBox11.Text & " |-| " & whichnumber.ToString & "th Logged in - " & Name)
 			End If
 
 		End If
