@@ -5,8 +5,4 @@ Partial Public Class Form1
     Dim WT1, WT2, GL1, GL2, TY1, TY2 As DateTime
 #End Region
 
-#Region " Form Designer"
-
-#End Region
-
 End Class

@@ -217,7 +217,7 @@ Partial Public Class Form1
         Dim x As Integer
         Dim cardno As Integer
         Dim total As Integer
-        Dim ace As Boolean = Nothing
+        Dim ace As Boolean
         For x = 1 To 4
             total = 0
             ace = False
@@ -260,14 +260,14 @@ Partial Public Class Form1
 
     Private Function Check21s() As Integer
         Dim x As Integer
-        Dim foundcashes As Integer = 0
+        Dim found21s As Integer = 0
         For x = 1 To 8
             If CardTotals(x).Text = "21" Then
-                foundcashes = foundcashes + 1
+                found21s = found21s + 1
                 CardTotals(x).BackColor = Color.Green
             End If
         Next
-        If foundcashes > 0 Then
+        If found21s > 0 Then
             Me.Refresh()
             Thread.Sleep(500)
             For x = 1 To 8
@@ -280,7 +280,7 @@ Partial Public Class Form1
             Thread.Sleep(250)
             SetTotals()
         End If
-        Return foundcashes
+        Return found21s
     End Function
 
     Private Function CheckBusts() As Integer
