@@ -348,7 +348,7 @@ Partial Public Class Form1
 		AntiBlitz = False
 
 		' Read the entire top section of BB
-		RTB_Temp.Text = (DapiGetText(ChatBuffer, Len(ChatBuffer), 1500))
+		RTB_Temp.Text = DapiGetText(ChatBuffer, Len(ChatBuffer), 1500)
 		' Five characters or fewer is treated as a read that timed out.
 		If RTB_Temp.TextLength > 5 Then
 			' found something in the BB

@@ -204,7 +204,7 @@ Partial Public Class Form1
                             points = points - busts
                         End If
                         Label_Points.Text = points.ToString()
-                        DapiESP(TB_HostName.Text, "Blitz21:Round" & Label_Round.Text & ":" & CardsPlayed.ToString, 5000)
+                        DapiESP(TB_HostName.Text, "Blitz21:Round" & Label_Round.Text & ":" & CardsPlayed, 5000)
                     End If
                     RunBackup()
                 End If
@@ -391,7 +391,7 @@ Partial Public Class Form1
         Dim z As Integer
         Dim backup As String = "Blitz21 PlayerCard Backup" & vbNewLine
         backup = backup & "Host = " & TB_HostName.Text & vbNewLine
-        backup = backup & "CardsPlayed = " & CardsPlayed.ToString & vbNewLine
+        backup = backup & "CardsPlayed = " & CardsPlayed & vbNewLine
         backup = backup & "Points = " & Label_Points.Text & vbNewLine
         backup = backup & "Cards Left = " & Label_CardsLeft.Text & vbNewLine
         backup = backup & "Round = " & Label_Round.Text & vbNewLine

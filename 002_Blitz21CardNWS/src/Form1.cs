@@ -265,7 +265,7 @@ namespace Blitz21CardNWS
 			// finalizer, those objects may already be finalized.
 			if (disposing)
 			{
-				if (!(components == null))
+				if (components != null)
 				{
 					components.Dispose();
 				}
